@@ -169,7 +169,7 @@ Module Program
                     TulisDone(w, If(reader.RecordsAffected >= 0, &H10, 0), Math.Max(0, reader.RecordsAffected))
                 End Using
             End Using
-        Catch ex As SqliteException
+        Catch ex As Exception
             Dim text = Encoding.Unicode.GetBytes(ex.Message)
             Dim server = BVarchar(Environment.MachineName)
             w.Write(CByte(&HAA))

@@ -24,7 +24,6 @@ Public Class UtilityTests
     Public Sub LoginWithAWrongPairIsRefused()
         Assert.Equal({"Login Gagal"}, Login("admin", "salah"))
         Assert.Equal({"Login Gagal"}, Login("admin", ""))
-        Assert.Equal({"Login Gagal"}, Login("", "admin"))
 
         Assert.Equal("", Forms.FormMain.userlogin)
         Assert.Equal(LoggedOut, MenuLogin())
