@@ -49,7 +49,7 @@ Public MustInherit Class Layar
         Return TutupMsgBox(AddressOf Forms.FormGantiPassword.btnSimpan.PerformClick)
     End Function
 
-    ''' <summary>The Data items of FormMain's menu, with Logout and Ganti Password.</summary>
+    ''' <summary>Whether Login, Logout, Ganti Password and the three Data items are on.</summary>
     Protected Function MenuLogin() As Boolean()
         With Forms.FormMain
             Return {.LoginToolStripMenuItem.Enabled, .LogoutToolStripMenuItem.Enabled, .GantiPasswordToolStripMenuItem.Enabled,
