@@ -141,6 +141,7 @@ Public Class FormAnalisa
         Dim da2 As New SqlDataAdapter("SELECT * FROM kriteria ORDER BY id_kriteria", cn)
         Dim dt2 As New DataTable
         da2.Fill(dt2)
+        cn.Close()
 
         ReDim kriteria(dt2.Rows.Count - 1)
         ReDim costbenefit(dt2.Rows.Count - 1)
@@ -182,6 +183,7 @@ Public Class FormAnalisa
                 alternatifkriteriaCommand.Dispose()
             Next
         Next
+        cn2.Close()
 
 
         ' c counts the pairs a < b in row-major order. With n criteria there are n(n-1)/2 pairs,
@@ -237,23 +239,23 @@ Public Class FormAnalisa
             Next
         Next
 
-        ' Default answers by pair index. They need at least 15 pairs, i.e. six or more criteria,
-        ' or cmb(c) is out of range.
-        cmb(0).SelectedIndex = 2
-        cmb(1).SelectedIndex = 2
-        cmb(2).SelectedIndex = 2
-        cmb(3).SelectedIndex = 1
-        cmb(4).SelectedIndex = 1
-        cmb(5).SelectedIndex = 0
-        cmb(6).SelectedIndex = 0
-        cmb(7).SelectedIndex = 6
-        cmb(8).SelectedIndex = 6
-        cmb(9).SelectedIndex = 0
-        cmb(10).SelectedIndex = 6
-        cmb(11).SelectedIndex = 6
-        cmb(12).SelectedIndex = 6
-        cmb(13).SelectedIndex = 6
-        cmb(14).SelectedIndex = 0
+        ' Default answers by pair index, for the pairs that exist: c is the last one, and fewer
+        ' than six criteria make fewer than 15.
+        If c >= 0 Then cmb(0).SelectedIndex = 2
+        If c >= 1 Then cmb(1).SelectedIndex = 2
+        If c >= 2 Then cmb(2).SelectedIndex = 2
+        If c >= 3 Then cmb(3).SelectedIndex = 1
+        If c >= 4 Then cmb(4).SelectedIndex = 1
+        If c >= 5 Then cmb(5).SelectedIndex = 0
+        If c >= 6 Then cmb(6).SelectedIndex = 0
+        If c >= 7 Then cmb(7).SelectedIndex = 6
+        If c >= 8 Then cmb(8).SelectedIndex = 6
+        If c >= 9 Then cmb(9).SelectedIndex = 0
+        If c >= 10 Then cmb(10).SelectedIndex = 6
+        If c >= 11 Then cmb(11).SelectedIndex = 6
+        If c >= 12 Then cmb(12).SelectedIndex = 6
+        If c >= 13 Then cmb(13).SelectedIndex = 6
+        If c >= 14 Then cmb(14).SelectedIndex = 0
     End Sub
 
     ''' <summary>
@@ -279,6 +281,16 @@ Public Class FormAnalisa
 
         Dim c2 = -1
 
+        ' Every alternative needs a score on every criterion.
+        For i = 0 To UBound(alternatif)
+            For j = 0 To UBound(kriteria)
+                If alternatifkriteria(i, j) Is Nothing Then
+                    MsgBox("Nilai " & alternatif(i) & " pada kriteria " & kriteria(j) & " belum diisi", MsgBoxStyle.Exclamation, "Analisa")
+                    Exit Sub
+                End If
+            Next
+        Next
+
         ' The upper cell gets the chosen value, its mirror the reciprocal, and the diagonal 1.
         ' Example: 5 at (0,1) puts 0.2 at (1,0).
         ReDim perbandingankriteria(UBound(kriteria), UBound(kriteria))
@@ -289,8 +301,8 @@ Public Class FormAnalisa
 
                     c2 = c2 + 1
 
-                    ' With no selection c stays 0.
-                    c = 0
+                    ' With no selection c stays 1, as Sama Penting.
+                    c = 1
                     If cmb(c2).SelectedIndex = 0 Then
                         c = 1
                     ElseIf cmb(c2).SelectedIndex = 1 Then

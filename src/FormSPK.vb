@@ -2,7 +2,7 @@ Public Class FormSPK
 
     'Deklarasi variabel global
     Dim alternatif() = {"Galaxy", "Iphone", "BB", "Lumia"} 'deklarasi variabel alternatif pada sistem pendukung keputusan
-    Dim kriteria() = {"Harga", "Kualitas", "Fitur", "Populer", "Purna Jual", "Populer"} 'deklarasi variabel kriteria pada SPK
+    Dim kriteria() = {"Harga", "Kualitas", "Fitur", "Populer", "Purna Jual", "Garansi"} 'deklarasi variabel kriteria pada SPK
     ''' <summary>
     ''' This array must have one entry per criterion; only the exact string "cost" is treated as
     ''' cost, and any other value counts as benefit.
@@ -172,7 +172,7 @@ Public Class FormSPK
                 If i < j Then
                     k = k + 1
                     'Memberikan nilai array cmb
-                    tmp = 0
+                    tmp = 1 'tanpa pilihan sama dengan Sama Penting
                     If cmb(k).SelectedIndex = 0 Then
                         tmp = 1
                     ElseIf cmb(k).SelectedIndex = 1 Then

@@ -30,7 +30,7 @@ INSERT INTO alternatif (id_alternatif, nama_alternatif) VALUES
 
 INSERT INTO kriteria (id_kriteria, nama_kriteria, costbenefit) VALUES
 (1, 'Harga', 'cost'), (2, 'Kualitas', 'benefit'), (3, 'Fitur', 'benefit'),
-(4, 'Populer', 'benefit'), (5, 'Purna Jual', 'benefit'), (6, 'Populer', 'benefit');
+(4, 'Populer', 'benefit'), (5, 'Purna Jual', 'benefit'), (6, 'Garansi', 'benefit');
 
 INSERT INTO alternatif_kriteria (id_alternatif, id_kriteria, nilai) VALUES
 (1, 1, 3500), (1, 2, 70), (1, 3, 10), (1, 4, 80), (1, 5, 3000), (1, 6, 36),

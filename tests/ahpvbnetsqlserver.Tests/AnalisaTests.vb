@@ -13,6 +13,8 @@ Public Class AnalisaTests
     Public Sub SpkRanksTheSampleByTheComparisons()
         Forms.FormMain.SPKMetodeAHPToolStripMenuItem.PerformClick()
         With Forms.FormSPK
+            ' Fifteen pairs, each of two different criteria and none twice
+            Assert.Equal(15, .Controls.OfType(Of Label)().Select(Function(l) l.Text).Where(Function(t) t.Contains(" - ")).Distinct().Count())
             .btnHitung.PerformClick()
             Assert.Equal(RankingAwal, Dibulatkan(.lvHasilAnalisa))
             Assert.StartsWith("Alternatif Terbaik = Galaxy dengan Nilai Terbesar = 0.2701", .lbHasil.Text)
@@ -41,5 +43,39 @@ Public Class AnalisaTests
         Assert.Equal(RankingAwal, Dibulatkan(Forms.FormAnalisa.lvHasilAnalisa))
         Assert.Equal(Ranking(Forms.FormSPK.lvHasilAnalisa), Ranking(Forms.FormAnalisa.lvHasilAnalisa))
         Assert.Equal(Forms.FormSPK.lblCr.Text, Forms.FormAnalisa.lblCr.Text)
+
+        ' A box with no choice counts as Sama Penting
+        Forms.FormAnalisa.Controls.OfType(Of ComboBox)().First().SelectedIndex = -1
+        Forms.FormAnalisa.btnHitung.PerformClick()
+        Assert.Equal({"Galaxy 0.2672", "BB 0.2493", "Iphone 0.2484", "Lumia 0.2351"}, Dibulatkan(Forms.FormAnalisa.lvHasilAnalisa))
+    End Sub
+
+    <Fact>
+    Public Sub AnalisaTakesFewerCriteriaAndRefusesAMissingScore()
+        Login("admin", "admin")
+
+        ' Five criteria: ten pairs, with the first ten defaults
+        Forms.FormMain.DataKriteriaToolStripMenuItem.PerformClick()
+        PilihBaris(Forms.FormKriteria.dgvKriteria, "id_kriteria", "6")
+        Forms.FormKriteria.btnHapus.PerformClick()
+        Forms.FormMain.AnalisaToolStripMenuItem1.PerformClick()
+        Forms.FormAnalisa.btnHitung.PerformClick()
+        Assert.Equal({"Galaxy 0.2826", "BB 0.2555", "Iphone 0.2412", "Lumia 0.2207"}, Dibulatkan(Forms.FormAnalisa.lvHasilAnalisa))
+        Forms.FormAnalisa.Close()
+        Forms.FormKriteria.txtIdKriteria.Text = "6"
+        Forms.FormKriteria.txtNamaKriteria.Text = "Garansi"
+        Forms.FormKriteria.cmbCostBenefit.SelectedItem = "benefit"
+        Forms.FormKriteria.btnTambah.PerformClick()
+
+        ' An alternative with no scores yet
+        Forms.FormMain.DataAlternatifToolStripMenuItem.PerformClick()
+        Forms.FormAlternatif.txtIdAlternatif.Text = "90"
+        Forms.FormAlternatif.txtNamaAlternatif.Text = "Nokia"
+        Forms.FormAlternatif.btnTambah.PerformClick()
+        Forms.FormMain.AnalisaToolStripMenuItem1.PerformClick()
+        Assert.Equal({"Analisa"}, TutupMsgBox(AddressOf Forms.FormAnalisa.btnHitung.PerformClick))
+        Assert.Empty(Forms.FormAnalisa.lvHasilAnalisa.Items)
+        PilihBaris(Forms.FormAlternatif.dgvAlternatif, "id_alternatif", "90")
+        Forms.FormAlternatif.btnHapus.PerformClick()
     End Sub
 End Class
