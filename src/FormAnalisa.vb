@@ -276,8 +276,8 @@ Public Class FormAnalisa
 
 
         Dim a, b As Integer
-        Dim c, globalai
-        Dim tt
+        Dim c, hsltmp
+        Dim alternatiftmp
 
         Dim c2 = -1
 
@@ -499,12 +499,12 @@ Public Class FormAnalisa
             ' unswapped.
             For j = i To UBound(alternatif)
                 If hasilranking(j) > hasilranking(i) Then
-                    globalai = hasilranking(i)
-                    tt = alternatifranking(i)
+                    hsltmp = hasilranking(i)
+                    alternatiftmp = alternatifranking(i)
                     hasilranking(i) = hasilranking(j)
                     alternatifranking(i) = alternatifranking(j)
-                    hasilranking(j) = globalai
-                    alternatifranking(j) = tt
+                    hasilranking(j) = hsltmp
+                    alternatifranking(j) = alternatiftmp
                 End If
             Next
         Next
