@@ -32,8 +32,8 @@ Public Class FormSPK
         lv.Items.Clear() 'membuat list-item kosong
         lv.Columns.Clear() 'kolom dibuat kosong
 
-        Dim a, b As Integer, c() As String, i As Integer = 0 'deklarasi variabel c array string kosong
-        For a = i To UBound(arrdata, 2) 'mengulang pada setiap kolom
+        Dim a, b As Integer, c() As String 'deklarasi variabel c array string kosong
+        For a = 0 To UBound(arrdata, 2) 'mengulang pada setiap kolom
             lv.Columns.Add("") 'menambahkan kolom baru
         Next
         For a = 0 To UBound(arrdata) 'mengulang pada setiap baris
@@ -52,8 +52,8 @@ Public Class FormSPK
         lv.Items.Clear() 'membuat list-item kosong
         lv.Columns.Clear() 'kolom dibuat kosong
 
-        Dim a As Integer, c() As String, j As Integer = 0
-        For a = j To UBound(arrdata) 'mengulang pada setiap baris
+        Dim a As Integer, c() As String
+        For a = 0 To UBound(arrdata) 'mengulang pada setiap baris
             lv.Columns.Add("") 'menambahkan kolom baru
         Next
         ReDim c(UBound(arrdata)) 'menambahkan jumlah maksimal array
@@ -131,9 +131,9 @@ Public Class FormSPK
         Next
 
         'memberikan nilai index awal untuk combobox
-        cmb(0).SelectedIndex = 2
         ' These indices address cmb by the k order above, so they only fit while kriteria keeps
         ' six entries.
+        cmb(0).SelectedIndex = 2
         cmb(1).SelectedIndex = 2
         cmb(2).SelectedIndex = 2
         cmb(3).SelectedIndex = 1
@@ -274,8 +274,8 @@ Public Class FormSPK
         ci = (t - kriteria.Length) / (kriteria.Length - 1)
 
         'ri
+        ' ri depends only on the number of criteria; with the six criteria here 1.24 is used.
         If kriteria.Length = 3 Then
-            ' ri depends only on the number of criteria; with the six criteria here 1.24 is used.
             ri = 0.58
         ElseIf kriteria.Length = 4 Then
             ri = 0.9
